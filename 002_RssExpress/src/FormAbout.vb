@@ -1,0 +1,20 @@
+Public Class FormAbout
+
+    Public Sub New()
+        MyBase.New()
+
+        'この呼び出しは Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+        'InitializeComponent() 呼び出しの後で初期化処理を追加
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, _
+            ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+
+        ' LinkData は呼び出し元が設定するアドレス
+        System.Diagnostics.Process.Start(CStr(e.Link.LinkData))
+
+    End Sub
+
+End Class
