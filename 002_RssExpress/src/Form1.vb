@@ -784,6 +784,18 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub TreeView1_BeforeCollapse(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeView1.BeforeCollapse
+        '========================================
+        '　閉じる前
+        '
+        '========================================
+        ' Collapsing moves a selected item onto its site, and AfterSelect would then expand the
+        ' site again; moving the selection first keeps the site closed.
+        If Not IsNothing(TreeView1.SelectedNode) AndAlso TreeView1.SelectedNode.Parent Is e.Node Then
+            TreeView1.SelectedNode = e.Node
+        End If
+    End Sub
+
     Private Sub TreeView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseDown
         '========================================
         '　マウス押下
