@@ -1,4 +1,4 @@
-// Stand-in for MSIELib, the interop assembly made from the MSInfo ActiveX control's type library,
+// Stand-in for MSIELib, the interop assembly made from the wrapped ActiveX control's type library,
 // which can't be had here. It holds the two interfaces AxMSIELib.AxMsie uses, with only the
 // members that AxMsie calls; nothing implements them, since there is no control to attach.
 namespace MSIELib {
