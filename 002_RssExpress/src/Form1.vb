@@ -807,7 +807,6 @@ Partial Public Class Form1
         If IsNothing(tmpNode) Then
             Exit Sub
         End If
-        Application.DoEvents()
 
         Select Case e.Button
             Case MouseButtons.Middle
@@ -824,6 +823,8 @@ Partial Public Class Form1
                 TreeView1.SelectedNode = tmpNode
                 Me.Text = tmpNode.Text
         End Select
+        ' Pumped after the selection, so a context menu already queued by the press acts on it.
+        Application.DoEvents()
 
     End Sub
 
