@@ -13,7 +13,12 @@ Public Class FormAbout
             ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         ' LinkData は呼び出し元が設定するアドレス
-        System.Diagnostics.Process.Start(CStr(e.Link.LinkData))
+        Try
+            System.Diagnostics.Process.Start(CStr(e.Link.LinkData))
+        Catch ex As Exception
+            ' No program to open the address with: say so and keep running.
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 
