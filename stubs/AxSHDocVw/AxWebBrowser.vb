@@ -79,7 +79,6 @@ Namespace Global.AxSHDocVw
             If intIndex < 0 Or intIndex >= mstrHistory.Count Then
                 Throw New InvalidOperationException("履歴がありません")
             End If
-            Dim strURL As String = CStr(mstrHistory(intIndex))
             RaiseEvent BeforeNavigate2(Me, New DWebBrowserEvents2_BeforeNavigate2Event)
             mintHistoryIndex = intIndex
             RaiseEvent NavigateComplete2(Me, New DWebBrowserEvents2_NavigateComplete2Event(Me))
