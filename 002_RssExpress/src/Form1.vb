@@ -50,6 +50,8 @@ Partial Public Class Form1
         ' feed synchronously. This way the window and the loading caption appear first.
         Me.Show()
         Application.DoEvents()
+        ' Mono scales the controls after the last Resize, so the tree height is set once more here.
+        Form1_Resize(Me, EventArgs.Empty)
 
         txtURL.Text = ""
 

@@ -319,6 +319,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub ResizeAndSplitterShareTheHeightBetweenTreeAndDescription()
         StartWithSiteA()
+        Assert.Equal(mfrm.Height - 198, mfrm.TreeView1.Height)
 
         mfrm.Height = 600
         Assert.Equal(600 - 198, mfrm.TreeView1.Height)
