@@ -537,6 +537,8 @@ Partial Public Class Form1
         '　Splitter2　ダブルクリック時
         '
         '========================================
+        ' Release the press's capture, or the splitter's mouse-up puts the old width back.
+        Splitter2.Capture = False
         If AxWebBrowser1.Width = 25 Then
             AxWebBrowser1.Width = Me.Width - 300
         Else

@@ -180,7 +180,11 @@ Public Class Form1Tests
 
         mfrm.mnuView_CloseIE.PerformClick()
         Assert.Equal(25, mfrm.AxWebBrowser1.Width)
+        ' A double-click presses the splitter twice; its release must not drag the pane back.
+        Dim press As New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)
+        Raise(mfrm.Splitter2, "OnMouseDown", press)
         Raise(mfrm.Splitter2, "OnDoubleClick", EventArgs.Empty)
+        Raise(mfrm.Splitter2, "OnMouseUp", press)
         Assert.Equal(mfrm.Width - 300, mfrm.AxWebBrowser1.Width)
     End Sub
 
