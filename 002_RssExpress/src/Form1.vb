@@ -118,6 +118,8 @@ Partial Public Class Form1
 
         'アプリケーション終了処理
         SaveConfig()
+        ' A tray icon still shown at exit makes its finalizer fail.
+        NotifyIcon1.Visible = False
 
     End Sub
 

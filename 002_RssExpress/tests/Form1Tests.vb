@@ -308,6 +308,7 @@ Public Class Form1Tests
         gintWordMaxIndex = 1
 
         mfrm.mnuFile_Quit.PerformClick()
+        Assert.False(mfrm.NotifyIcon1.Visible)
         gintSiteMaxIndex = -1
         mfrm = New Form1
         mfrm.Show()
