@@ -896,7 +896,8 @@ Partial Public Class Form1
     Private Sub AxWebBrowser1_BeforeNavigate2(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles AxWebBrowser1.BeforeNavigate2
         ' The loading text stays until NavigateComplete2 or DocumentComplete resets the caption.
         SetFormText("読み込み中...")
-        AxWebBrowser1.Document.Focus()
+        ' Before the first navigation completes the browser has no document yet.
+        If Not IsNothing(AxWebBrowser1.Document) Then AxWebBrowser1.Document.Focus()
     End Sub
 
     Private Sub AxWebBrowser1_UpdatePageStatus(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_UpdatePageStatusEvent) Handles AxWebBrowser1.UpdatePageStatus

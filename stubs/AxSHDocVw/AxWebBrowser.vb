@@ -21,7 +21,6 @@ Namespace Global.AxSHDocVw
         Public Sub New()
             MyBase.New()
             Me.BackColor = Color.White
-            mobjDocument = New mshtml.HTMLDocumentClass(Me)
         End Sub
 
         Public Property OcxState() As AxHost.State
@@ -81,6 +80,10 @@ Namespace Global.AxSHDocVw
             End If
             RaiseEvent BeforeNavigate2(Me, New DWebBrowserEvents2_BeforeNavigate2Event)
             mintHistoryIndex = intIndex
+            ' 最初の移動が終わるまで Document は Nothing
+            If mobjDocument Is Nothing Then
+                mobjDocument = New mshtml.HTMLDocumentClass(Me)
+            End If
             RaiseEvent NavigateComplete2(Me, New DWebBrowserEvents2_NavigateComplete2Event(Me))
             RaiseEvent DocumentComplete(Me, New DWebBrowserEvents2_DocumentCompleteEvent)
             Invalidate()
