@@ -212,8 +212,16 @@ Partial Public Class Form1
                     Exit For
                 End If
                 node = xmlItems.Item(i)
-                strTitle = node.GetElementsByTagName("title")(0).InnerText
-                strLink = node.GetElementsByTagName("link")(0).InnerText
+                If node.GetElementsByTagName("title").Count > 0 Then
+                    strTitle = node.GetElementsByTagName("title")(0).InnerText
+                Else
+                    strTitle = ""
+                End If
+                If node.GetElementsByTagName("link").Count > 0 Then
+                    strLink = node.GetElementsByTagName("link")(0).InnerText
+                Else
+                    strLink = ""
+                End If
 
                 If node.GetElementsByTagName("description").Count > 0 Then
                     strDescription = node.GetElementsByTagName("description")(0).InnerText

@@ -14,6 +14,8 @@ Public Class Form1Tests
         "<item><title>Plain</title><link>http://127.0.0.1/a/3</link></item></channel></rss>")
     Private Shared ReadOnly TechPath As String = WriteFeed("tech.xml", "<rss><channel><title>Tech Feed</title><link>http://127.0.0.1/t</link>" & _
         "<description>Tech</description><item><title>Compilers</title><link>http://127.0.0.1/t/1</link></item></channel></rss>")
+    Private Shared ReadOnly UntitledPath As String = WriteFeed("untitled.xml", "<rss><channel><title>Notes</title><link>http://127.0.0.1/n</link>" & _
+        "<description>N</description><item><description>no title or link</description></item><item><title>Titled</title><link>l</link></item></channel></rss>")
     Private Shared ReadOnly ConfigPath As String = AppDomain.CurrentDomain.BaseDirectory & "config.xml"
 
     Private mfrm As Form1
@@ -67,15 +69,18 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartShowsEachSiteItsItemsAnErrorNodeAndWatchWordIcons()
-        StartForm("<root><site>" & FeedPath & "</site><site>" & FeedPath & ".missing</site><word>sunny</word></root>")
+        StartForm("<root><site>" & FeedPath & "</site><site>" & FeedPath & ".missing</site><site>" & UntitledPath & "</site><word>sunny</word></root>")
         Dim site As TreeNode = mfrm.TreeView1.Nodes(0)
 
-        Assert.Equal(2, mfrm.TreeView1.Nodes.Count)
+        Assert.Equal(3, mfrm.TreeView1.Nodes.Count)
         Assert.Equal("Site A", site.Text)
         Assert.Equal("★Mono news『new build』", site.Nodes(0).Text)
         Assert.Equal("Weather『sunny day』", site.Nodes(1).Text)
         Assert.Equal("Plain", site.Nodes(2).Text)
         Assert.Equal("ERROR", mfrm.TreeView1.Nodes(1).Text)
+        ' An item with no title or link is kept, and so are the items after it.
+        Assert.Equal("『no title or link』", mfrm.TreeView1.Nodes(2).Nodes(0).Text)
+        Assert.Equal("Titled", mfrm.TreeView1.Nodes(2).Nodes(1).Text)
         ' Only the item holding the watch word gets the marked icon, and its site with it.
         Assert.Equal(4, site.Nodes(0).ImageIndex)
         Assert.Equal(2, site.Nodes(1).ImageIndex)
