@@ -241,7 +241,7 @@ Partial Public Class Form1
 
                 'チェック単語の存在を調査する()
 
-                If InStr(strTitle & strDescription, "M", CompareMethod.Binary) > 0 Then
+                If IsInstrCheckWord(strTitle & " " & strDescription) Then
                     ' In VB, "" compares equal to vbNullString, so an empty or missing description
                     ' drops the 『』 suffix.
                     If strDescription = vbNullString Then

@@ -74,8 +74,9 @@ Public Class Form1Tests
 
         Assert.Equal(3, mfrm.TreeView1.Nodes.Count)
         Assert.Equal("Site A", site.Text)
-        Assert.Equal("★Mono news『new build』", site.Nodes(0).Text)
-        Assert.Equal("Weather『sunny day』", site.Nodes(1).Text)
+        ' The ★ marks the items holding a watch word.
+        Assert.Equal("Mono news『new build』", site.Nodes(0).Text)
+        Assert.Equal("★Weather『sunny day』", site.Nodes(1).Text)
         Assert.Equal("Plain", site.Nodes(2).Text)
         Assert.Equal("ERROR", mfrm.TreeView1.Nodes(1).Text)
         ' An item with no title or link is kept, and so are the items after it.
