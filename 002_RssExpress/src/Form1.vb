@@ -85,8 +85,8 @@ Partial Public Class Form1
         '
         '========================================
 
-        gintSiteMaxIndex += 1
         If e.Data.GetDataPresent(DataFormats.Text) Then
+            gintSiteMaxIndex += 1
             MsgBox(e.Data.GetData(DataFormats.Text).ToString())
             gstrURL(gintSiteMaxIndex) = e.Data.GetData(DataFormats.Text).ToString()
 

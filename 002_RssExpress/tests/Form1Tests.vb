@@ -300,6 +300,9 @@ Public Class Form1Tests
                      strCaption = box.Text
                      box.DialogResult = DialogResult.OK
                  End Sub)
+        ' A drop with no text adds no site.
+        Raise(mfrm, "OnDragDrop", New DragEventArgs(New DataObject(), 0, 0, 0, DragDropEffects.All, DragDropEffects.Link))
+        Assert.Equal(0, gintSiteMaxIndex)
         Raise(mfrm, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.Text, TechPath), 0, 0, 0, DragDropEffects.All, DragDropEffects.Link))
 
         Assert.NotNull(strCaption)
