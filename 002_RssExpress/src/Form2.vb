@@ -10,8 +10,8 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Moves the shared words into the list and blanks each slot, so slots freed by deletions stay
-    ''' empty after the close handler writes back.
+    ''' Copies the shared words into the list. Only the close handler writes them back; closing the
+    ''' window any other way leaves them as they were.
     ''' </summary>
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -23,7 +23,6 @@ Public Class Form2
 
         For i = 0 To gintWordMaxIndex
             lstWords.Items.Add(gstrWord(i))
-            gstrWord(i) = ""
         Next i
     End Sub
 
@@ -74,6 +73,10 @@ Public Class Form2
         Dim i As Integer
 
         ' Escape also runs this handler via CancelButton. An empty list is stored as max index -1.
+        ' Each slot is blanked first, so slots freed by deletions stay empty.
+        For i = 0 To gintWordMaxIndex
+            gstrWord(i) = ""
+        Next i
         If lstWords.Items.Count > 0 Then
             gintWordMaxIndex = lstWords.Items.Count - 1
             For i = 0 To lstWords.Items.Count - 1

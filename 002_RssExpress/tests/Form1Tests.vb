@@ -253,6 +253,12 @@ Public Class Form1Tests
         Assert.Equal("Mono", gstrWord(0))
         Assert.Equal(2, mfrm.TreeView1.Nodes(0).Nodes(0).ImageIndex)
         Assert.Equal(4, mfrm.TreeView1.Nodes(0).Nodes(1).ImageIndex)
+
+        ' Closing the window without the button keeps the words as they were.
+        OnDialog(Sub(dlg) dlg.Close())
+        mfrm.mnuTool_Word.PerformClick()
+        Assert.Equal(0, gintWordMaxIndex)
+        Assert.Equal("Mono", gstrWord(0))
     End Sub
 
     <Fact>
