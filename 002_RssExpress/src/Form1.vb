@@ -18,6 +18,9 @@ Partial Public Class Form1
 
     Dim gintDescriptionHeight As Integer = 0
 
+    ' Set when config.xml exists but can't be read, so quitting does not save over it.
+    Dim gbolConfigError As Boolean = False
+
     <STAThread()> _
     Public Shared Sub Main()
         Application.Run(New Form1)
@@ -117,7 +120,7 @@ Partial Public Class Form1
         '========================================
 
         'アプリケーション終了処理
-        SaveConfig()
+        If Not gbolConfigError Then SaveConfig()
         ' A tray icon still shown at exit makes its finalizer fail.
         NotifyIcon1.Visible = False
 
@@ -453,6 +456,7 @@ Partial Public Class Form1
         '
         '========================================
         SaveConfig()
+        gbolConfigError = False
         MsgBox("保存が終了しました", MsgBoxStyle.OKOnly Or MsgBoxStyle.Information, "メッセージ")
 
     End Sub
@@ -462,7 +466,7 @@ Partial Public Class Form1
         '　終了クリック時
         '
         '========================================
-        SaveConfig()
+        If Not gbolConfigError Then SaveConfig()
         Me.Close()
 
     End Sub
@@ -682,6 +686,11 @@ Partial Public Class Form1
             gintWordMaxIndex = intSiteCount - 1
 
         Catch ex As Exception
+            ' A missing config.xml is a first start. One that can't be read is reported.
+            If System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "config.xml") Then
+                gbolConfigError = True
+                MsgBox(ex.Message)
+            End If
         End Try
 
     End Sub

@@ -365,7 +365,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ConfigWithoutWordsEmptiesTheDefaultsAndAMissingOneKeepsThem()
+    Public Sub ConfigWithoutWordsEmptiesTheDefaultsAMissingOneKeepsThemAndABrokenOneIsKept()
         StartForm("<root><site>" & FeedPath & "</site></root>")
         Assert.Equal(-1, gintWordMaxIndex)
         Dispose()
@@ -377,6 +377,17 @@ Public Class Form1Tests
         Assert.Equal(1, gintWordMaxIndex)
         Assert.Equal("テスト", gstrWord(0))
         Assert.Equal(0, mfrm.TreeView1.Nodes.Count)
+
+        ' A config.xml that can't be read is reported and not saved over at quit.
+        Dim strMessage As String = Nothing
+        OnDialog(Sub(box)
+                     strMessage = box.Text
+                     box.DialogResult = DialogResult.OK
+                 End Sub)
+        StartForm("<root><site>" & FeedPath & "</site>")
+        Assert.NotNull(strMessage)
+        mfrm.mnuFile_Quit.PerformClick()
+        Assert.Equal("<root><site>" & FeedPath & "</site>", IO.File.ReadAllText(ConfigPath))
     End Sub
 
     <Fact>
