@@ -456,7 +456,6 @@ Partial Public Class Form1
         '
         '========================================
         SaveConfig()
-        gbolConfigError = False
         MsgBox("保存が終了しました", MsgBoxStyle.OKOnly Or MsgBoxStyle.Information, "メッセージ")
 
     End Sub
@@ -689,7 +688,7 @@ Partial Public Class Form1
             ' A missing config.xml is a first start. One that can't be read is reported.
             If System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "config.xml") Then
                 gbolConfigError = True
-                MsgBox(ex.Message)
+                MsgBox("config.xml を読み込めません。終了時に上書きしません。" & vbCrLf & ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "エラー")
             End If
         End Try
 

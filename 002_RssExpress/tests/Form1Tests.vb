@@ -385,7 +385,7 @@ Public Class Form1Tests
                      box.DialogResult = DialogResult.OK
                  End Sub)
         StartForm("<root><site>" & FeedPath & "</site>")
-        Assert.NotNull(strMessage)
+        Assert.Equal("エラー", strMessage)
         mfrm.mnuFile_Quit.PerformClick()
         Assert.Equal("<root><site>" & FeedPath & "</site>", IO.File.ReadAllText(ConfigPath))
     End Sub
