@@ -763,8 +763,8 @@ Partial Public Class Form1
         '
         '========================================
         Dim tmpNode As New TreeNode
-        Dim int1 As Integer
-        Dim int2 As Integer
+        Dim intIndex As Integer
+        Dim intSiteIndex As Integer
 
         tmpNode = TreeView1.GetNodeAt(e.X, e.Y)
         If IsNothing(tmpNode) Then
@@ -774,13 +774,13 @@ Partial Public Class Form1
         ' A root node has no parent, so -1 asks for the site's own text. Hovering updates the
         ' description without changing the selection.
         If IsNothing(tmpNode.Parent) Then
-            int2 = tmpNode.Index
-            int1 = -1
+            intSiteIndex = tmpNode.Index
+            intIndex = -1
         Else
-            int2 = tmpNode.Parent.Index
-            int1 = tmpNode.Index
+            intSiteIndex = tmpNode.Parent.Index
+            intIndex = tmpNode.Index
         End If
-        ShowDescription(int2, int1)
+        ShowDescription(intSiteIndex, intIndex)
 
     End Sub
 
