@@ -730,7 +730,6 @@ Partial Public Class Form1
         '
         '========================================
         Dim i As Integer
-        Dim bolTmp As Boolean = False
 
         ' With gintWordMaxIndex = -1 the loop does not run and the result is False. Binary compare
         ' is case-sensitive. An empty registered word makes InStr return 1, so it matches every
