@@ -712,7 +712,7 @@ Partial Public Class Form1
                 ' while the tree is built by DispSiteTree. The space keeps a word from matching
                 ' across the end of the title and the start of the description, unless the word
                 ' itself contains a space.
-                If IsInstrCheckWord(gstrTitle(CInt(siteNode.Index), CInt(newsNode.Index)) & " " & gstrDescription(CInt(siteNode.Index), CInt(newsNode.Index))) Then
+                If IsInstrCheckWord(gstrTitle(siteNode.Index, newsNode.Index) & " " & gstrDescription(siteNode.Index, newsNode.Index)) Then
                     newsNode.ImageIndex = 2
                     newsNode.SelectedImageIndex = 3
                     siteNode.ImageIndex = 6
