@@ -761,7 +761,7 @@ Partial Public Class Form1
         '　マウス移動
         '
         '========================================
-        Dim tmpNode As New TreeNode
+        Dim tmpNode As TreeNode
         Dim intIndex As Integer
         Dim intSiteIndex As Integer
 
@@ -788,7 +788,7 @@ Partial Public Class Form1
         '　選択時
         '
         '========================================
-        Dim tmpNode As New TreeNode
+        Dim tmpNode As TreeNode
 
         tmpNode = e.Node
         If IsNothing(tmpNode) Then
@@ -822,7 +822,7 @@ Partial Public Class Form1
         '　マウス押下
         '
         '========================================
-        Dim tmpNode As New TreeNode
+        Dim tmpNode As TreeNode
 
         tmpNode = TreeView1.GetNodeAt(e.X, e.Y)
         If IsNothing(tmpNode) Then
