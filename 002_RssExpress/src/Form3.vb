@@ -31,48 +31,48 @@ Public Class Form3
     Private Sub btnUp_Click(ByVal sender As System.Object, _
             ByVal e As System.EventArgs) Handles btnUp.Click
 
-        Dim objIndex As Integer = lstSite.SelectedIndex
+        Dim intIndex As Integer = lstSite.SelectedIndex
 
-        If objIndex = -1 Then
+        If intIndex = -1 Then
             Exit Sub
         End If
 
-        If objIndex = 0 Then
+        If intIndex = 0 Then
             Exit Sub
         End If
 
-        ' Inserting at objIndex - 1 pushes the selected row to objIndex + 1, which is then
+        ' Inserting at intIndex - 1 pushes the selected row to intIndex + 1, which is then
         ' removed. E.g. row 2: copy at 1, original shifts to 3, 3 removed.
-        lstSite.Items.Insert(objIndex - 1, lstSite.Items(objIndex))
-        lstSite.Items.RemoveAt(objIndex + 1)
-        lstSite.SelectedIndex = objIndex - 1
+        lstSite.Items.Insert(intIndex - 1, lstSite.Items(intIndex))
+        lstSite.Items.RemoveAt(intIndex + 1)
+        lstSite.SelectedIndex = intIndex - 1
         
         ' SwapString takes ByRef, so the array elements themselves are exchanged.
-        SwapString(gstrSiteTitle(objIndex - 1), gstrSiteTitle(objIndex))
-        SwapString(gstrURL(objIndex - 1), gstrURL(objIndex))
+        SwapString(gstrSiteTitle(intIndex - 1), gstrSiteTitle(intIndex))
+        SwapString(gstrURL(intIndex - 1), gstrURL(intIndex))
     End Sub
 
     Private Sub btnDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown.Click
 
-        Dim objIndex As Integer = lstSite.SelectedIndex
-        Dim objMaxIndex As Integer = lstSite.Items.Count - 1
+        Dim intIndex As Integer = lstSite.SelectedIndex
+        Dim intMaxIndex As Integer = lstSite.Items.Count - 1
 
-        If objIndex = -1 Then
+        If intIndex = -1 Then
             Exit Sub
         End If
 
-        If objIndex = objMaxIndex Then
+        If intIndex = intMaxIndex Then
             Exit Sub
         End If
 
-        ' Inserting after the next row and then removing the original leaves the copy at objIndex
+        ' Inserting after the next row and then removing the original leaves the copy at intIndex
         ' + 1. E.g. row 1: copy at 3, removing 1 shifts it to 2.
-        lstSite.Items.Insert(objIndex + 2, lstSite.Items(objIndex))
-        lstSite.Items.RemoveAt(objIndex)
-        lstSite.SelectedIndex = objIndex + 1
+        lstSite.Items.Insert(intIndex + 2, lstSite.Items(intIndex))
+        lstSite.Items.RemoveAt(intIndex)
+        lstSite.SelectedIndex = intIndex + 1
         
-        SwapString(gstrSiteTitle(objIndex + 1), gstrSiteTitle(objIndex))
-        SwapString(gstrURL(objIndex + 1), gstrURL(objIndex))
+        SwapString(gstrSiteTitle(intIndex + 1), gstrSiteTitle(intIndex))
+        SwapString(gstrURL(intIndex + 1), gstrURL(intIndex))
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
