@@ -641,7 +641,7 @@ Partial Public Class Form1
         '
         '========================================
         Dim i As Integer
-        Dim intSiteCount As Integer
+        Dim intCount As Integer
         Dim xdoc As XmlDocument
         Dim root As XmlElement
         Dim xmlItems As XmlNodeList
@@ -664,25 +664,25 @@ Partial Public Class Form1
             xmlItems = root.GetElementsByTagName("site")
             ' Elements are read by tag name, so the order of site and word elements in the file
             ' does not matter.
-            intSiteCount = xmlItems.Count
-            If intSiteCount > 0 Then
-                For i = 0 To intSiteCount - 1
+            intCount = xmlItems.Count
+            If intCount > 0 Then
+                For i = 0 To intCount - 1
                     gstrURL(i) = xmlItems.Item(i).InnerText
                 Next i
             End If
             ' Zero site elements gives -1, which SaveConfig and DispSiteTree treat as an empty
             ' list. If reading fails, the catch leaves the lists and max indices unchanged.
-            gintSiteMaxIndex = intSiteCount - 1
+            gintSiteMaxIndex = intCount - 1
 
             'word の取得
             xmlItems = root.GetElementsByTagName("word")
-            intSiteCount = xmlItems.Count
-            If intSiteCount > 0 Then
-                For i = 0 To intSiteCount - 1
+            intCount = xmlItems.Count
+            If intCount > 0 Then
+                For i = 0 To intCount - 1
                     gstrWord(i) = xmlItems.Item(i).InnerText
                 Next i
             End If
-            gintWordMaxIndex = intSiteCount - 1
+            gintWordMaxIndex = intCount - 1
 
         Catch ex As Exception
             ' A missing config.xml is a first start. One that can't be read is reported.
