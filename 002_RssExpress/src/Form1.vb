@@ -442,8 +442,8 @@ Partial Public Class Form1
         'サイトの追加‐編集クリック時
         '
         '========================================
-        Dim frmTest As New Form3
-        frmTest.ShowDialog()
+        Dim frmSiteList As New Form3
+        frmSiteList.ShowDialog()
         ' redraw tree
         DispSiteTree()
         UpdateNodeIcon()
@@ -527,8 +527,8 @@ Partial Public Class Form1
         '　単語登録クリック時
         '
         '========================================
-        Dim frmTest As New Form2
-        frmTest.ShowDialog()
+        Dim frmWord As New Form2
+        frmWord.ShowDialog()
         ' Icons are recomputed from the stored titles and descriptions, without downloading again.
         UpdateNodeIcon()
     End Sub
